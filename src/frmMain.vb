@@ -19,10 +19,10 @@ Public Class frmMain
 
         Me.Cursor = Cursors.WaitCursor
         Try
-            ' Both strings are removed anywhere in the text, not only at the start. The bare host
-            ' is also used as a subdomain further down.
-            url = txtAddress.Text.Replace("http://", "")
-            url = url.Replace("www.", "")
+            ' The schemes and "www." are removed anywhere in the text, not only at the start, and
+            ' a path after the host is dropped. The bare host is also used as a subdomain further down.
+            url = txtAddress.Text.Replace("http://", "").Replace("https://", "")
+            url = url.Replace("www.", "").Split("/"c)(0)
             src = webClient.DownloadString("http://www.alexa.com/siteinfo/" & url & "#")
             ' Line breaks and tabs are removed so that the tags written side by side in the
             ' pattern still match markup split across lines.
@@ -30,6 +30,7 @@ Public Class frmMain
             alexaData = GetByRegex("<div class=""content1 noborder"" style=""margin-right: 20px;""><div>(?<data>.*?)</div>", src, "data")
             DropHtmlTags(alexaData)
             txtAlexa.Text = alexaData
+            txtVisitor.Text = ""
             src = webClient.DownloadString("http://" & url & ".visualizetraffic.com")
             ' When nothing matches, an empty string comes back, so Trim cannot fail. The box then
             ' shows only the suffix.
@@ -39,6 +40,7 @@ Public Class frmMain
             ' Any download or parsing error ends up here. The cursor is still reset below.
             MsgBox("Invalid address.", MsgBoxStyle.Exclamation, Me.Text)
         End Try
+        webClient.Dispose()
         Me.Cursor = Cursors.Default
     End Sub
 

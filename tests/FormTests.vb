@@ -36,12 +36,24 @@ Public Class FormTests
         Assert.True(form.IsDisposed)
     End Sub
 
-    <Fact>
-    Public Sub CheckShowsTheSummaryWithoutTagsAndTheDailyVisitors()
+    <Theory>
+    <InlineData("http://www.example.com")>
+    <InlineData("https://www.example.com/about")>
+    Public Sub CheckShowsTheSummaryWithoutTagsAndTheDailyVisitors(address As String)
         Using form As New frmMain()
+            ' Closes the "Invalid address." box, so that a failing Check fails the test.
+            Dim closer As New Timer With {.Interval = 200}
+            AddHandler closer.Tick,
+                Sub()
+                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                        If f IsNot form Then f.Close()
+                    Next
+                End Sub
+            closer.Start()
             form.Show()
-            form.txtAddress.Text = "http://www.example.com"
+            form.txtAddress.Text = address
             form.btnCheck.PerformClick()
+            closer.Dispose()
             Assert.Equal("Example.com has a traffic rank of 48,211 worldwide.", form.txtAlexa.Text)
             Assert.Equal("3,150 daily visitors", form.txtVisitor.Text)
         End Using
