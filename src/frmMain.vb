@@ -14,7 +14,6 @@ Public Class frmMain
         Dim src As String
         Dim url As String
         Dim webClient As New WebClient
-        Dim options1 As RegexOptions = RegexOptions.IgnoreCase Or RegexOptions.Singleline
         Dim alexaData, buffer As String
 
         Me.Cursor = Cursors.WaitCursor
