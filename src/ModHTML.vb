@@ -35,19 +35,16 @@ Module ModHTML
         '/// <param name="groupname">The group name to return.</param>
         '/// <returns>The group`s value.</returns>
 
-        Dim options1 As RegexOptions = RegexOptions.Singleline
-        Dim value As String = ""
         Dim reg As Regex
 
         '// create a new regular expression object
-        reg = New Regex(pattern, options1)
+        reg = New Regex(pattern, RegexOptions.Singleline)
         Dim m As Match = reg.Match(input)
 
         If m.Success Then
-            '// if the match succeeded, set the retrun value
-            '// to the value of the required group name
-            value = m.Groups(groupname).Value
-            Return value
+            '// if the match succeeded, return
+            '// the value of the required group name
+            Return m.Groups(groupname).Value
         Else
             Return ""
         End If
