@@ -14,7 +14,7 @@ Public Class frmMain
         Dim src As String
         Dim url As String
         Dim webClient As New WebClient
-        Dim alexaData, buffer As String
+        Dim alexaData, visitors As String
 
         Me.Cursor = Cursors.WaitCursor
         Try
@@ -33,8 +33,8 @@ Public Class frmMain
             src = webClient.DownloadString("http://" & url & ".visualizetraffic.com")
             ' When nothing matches, an empty string comes back, so Trim cannot fail. The box then
             ' shows only the suffix.
-            buffer = GetByRegex("with its(?<data>.*?)daily visitors", src, "data").Trim
-            txtVisitor.Text = buffer & " daily visitors"
+            visitors = GetByRegex("with its(?<data>.*?)daily visitors", src, "data").Trim
+            txtVisitor.Text = visitors & " daily visitors"
         Catch ex As Exception
             ' Any download or parsing error ends up here. The cursor is still reset below.
             MsgBox("Invalid address.", MsgBoxStyle.Exclamation, Me.Text)
