@@ -1,4 +1,3 @@
-Imports System.Text.RegularExpressions
 Imports System.Net
 Imports System.Web
 
